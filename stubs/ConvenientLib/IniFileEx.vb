@@ -1,8 +1,6 @@
 ' Stand-in for ConvenientLib's IniFileEx (ConvenientLib.Common.IniFiles), an outside library that no
 ' registry serves. It holds only the members cspVarSetup calls and hands the reading of the real file
 ' on to Microsoft.Extensions.Configuration.Ini.
-Imports Microsoft.Extensions.Configuration
-
 Namespace Common.IniFiles
 
     Public Class IniFileEx
