@@ -9,8 +9,7 @@ Module ModExtension
         If UBound(value, 1) >= index Then
             Return value(index)
         Else
-            Dim empty As T = Nothing
-            Return empty
+            Return Nothing
         End If
     End Function
 
@@ -23,8 +22,7 @@ Module ModExtension
         If value.Count - 1 >= index Then
             Return value(index)
         Else
-            Dim empty As T = Nothing
-            Return empty
+            Return Nothing
         End If
     End Function
 End Module
