@@ -1882,7 +1882,7 @@ Public Class clsVarSetup
                     ' it falls back to 20101. If the third part is present but empty or not
                     ' numeric, CInt throws. For example, "COM3/1" gives 20101, "COM3/1/9100" gives
                     ' 9100, and "COM3/1/" throws.
-                    Return CInt(If(parts.Length > 2 AndAlso parts(2) IsNot Nothing, parts(2), CObj(20101)))
+                    Return CInt(If(parts.Length > 2 AndAlso parts(2) IsNot Nothing, parts(2), 20101))
                 End Get
             End Property
             Public ReadOnly Property Url As String
